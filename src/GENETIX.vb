@@ -1,0 +1,16 @@
+''' <summary>
+''' Main window. Each button opens one of the other windows and minimizes this one; they set it
+''' back to Normal when they close.
+''' </summary>
+Public Class GENETIX
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        SecureHash.Show()
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        INFO.Show()
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+End Class
