@@ -1,8 +1,12 @@
 ''' <summary>
-''' Main window. Each button opens one of the other windows and minimizes this one; they set it
-''' back to Normal when they close.
+''' Main window. It runs the update check as it loads. Each button opens one of the other windows
+''' and minimizes this one; they set it back to Normal when they close.
 ''' </summary>
 Public Class GENETIX
+
+    Private Sub GENETIX_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Call New Updater().RunUpdate()
+    End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         SecureHash.Show()

@@ -5,8 +5,8 @@ Public Class Updater
 #Region "Variables"
     Private _CurrentVersion As Version
     Private _InstalledVersion As Version = My.Application.Info.Version
-    Private _VersionFileURL As String = ("https://updates.example/hwidchanger/master/Version.txt")
-    Private _BuildURL As String = ("https://updates.example/hwidchanger/raw/master/GENETIX.exe")
+    Private _VersionFileURL As String = If(Environment.GetEnvironmentVariable("UPDATER_VERSION_URL"), "https://updates.example/hwidchanger/master/Version.txt")
+    Private _BuildURL As String = If(Environment.GetEnvironmentVariable("UPDATER_BUILD_URL"), "https://updates.example/hwidchanger/raw/master/GENETIX.exe")
     Private _WebClient As WebClient
     Private _Delay As Integer = 2500
 #End Region
@@ -35,7 +35,7 @@ Public Class Updater
 #Region "Methods"
     Public Function RunUpdate()
         Dim client As New WebClient()
-        If IsURLAvailable("google.de") = True Then
+        If IsURLAvailable(If(Environment.GetEnvironmentVariable("UPDATER_PING_HOST"), "google.de")) = True Then
             Try
                 Dim rawOutput = client.DownloadString(_VersionFileURL)
                 Dim CurrentFileVersion = BuildVersion(rawOutput, 0)
@@ -49,8 +49,8 @@ Public Class Updater
                             Process.Start(ziel)
                             Application.Exit()
                         Else
-                            GENETIX.Close()
                             MsgBox("Update was not downloaded!")
+                            GENETIX.Close()
                             Application.Exit()
                             Exit Function
                         End If
