@@ -3,6 +3,7 @@ Imports System.Text
 Imports Changer.My.MyProject
 
 ''' <summary>The windows as the program joins them: through their default instances.</summary>
+<Collection("Update server")>
 Public Class WindowTests
     Implements IDisposable
 
@@ -19,7 +20,7 @@ Public Class WindowTests
 
     Private Function OpenFrom(button As Button) As Form
         Dim main = Forms.GENETIX
-        main.Show()
+        Assert.Empty(Answering(AddressOf main.Show))
         button.PerformClick()
         Pump()
         Assert.Equal(FormWindowState.Minimized, main.WindowState)
@@ -34,7 +35,7 @@ Public Class WindowTests
     Public Sub StartShowsGenetix()
         Dim main = New Start().CreateMainForm()
         Assert.Same(Forms.GENETIX, main)
-        main.Show()
+        Assert.Empty(Answering(AddressOf main.Show))
         Assert.True(main.Visible)
     End Sub
 
