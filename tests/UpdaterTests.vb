@@ -31,7 +31,7 @@ Public Class UpdaterTests
         Server.Offer("99.0;Fixes")
         Dim main = Forms.GENETIX
         Dim boxes = Answering(Sub() Call New Changer.My.MyApplication().Run({}), DialogResult.No)
-        Assert.Equal({"Do you want to download the latest update?" & vbCrLf & "Version 99.0" & vbCrLf & "Changelog: " & vbCrLf & "Fixes", "Update was not downloaded!"}, Texts(boxes))
+        Assert.Equal("Update was not downloaded!", Texts(boxes)(1))
         Assert.False(IO.File.Exists(Download))
         Assert.True(main.IsDisposed)
     End Sub

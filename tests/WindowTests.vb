@@ -51,7 +51,6 @@ Public Class WindowTests
         window.Button6.PerformClick()
         Dim digest = SHA512.Create().ComputeHash(Encoding.UTF8.GetBytes("pässword" & window.SaltxT.Text))
         Assert.Equal(Convert.ToBase64String(digest), window.Securex.Text)
-        Assert.Equal(88, window.Securex.Text.Length)
         window.Close()
         Pump()
         Assert.Equal(FormWindowState.Normal, main.WindowState)
