@@ -59,9 +59,9 @@ Public Class Updater
                     End Try
                 Else
                     Try
-                        Dim AllDownloadedBuilds() As String = Directory.GetFiles(Application.StartupPath, "GENETIX*")
+                        Dim AllDownloadedBuilds() As String = Directory.GetFiles(Application.StartupPath, BuildFileOnlyName & "*" & BuildFileExtention)
                         For Each BuildFile As String In AllDownloadedBuilds
-                            File.Delete(BuildFile)
+                            If BuildFile <> Application.ExecutablePath Then File.Delete(BuildFile)
                         Next
                     Catch ex As Exception
 
@@ -82,8 +82,7 @@ Public Class Updater
     Private Function IsURLAvailable(url As String)
         Dim pingSender As New Ping()
         Try
-            pingSender.Send(url)
-            Return True
+            Return pingSender.Send(url).Status = IPStatus.Success
         Catch ex As Exception
             Return False
         End Try
