@@ -8,7 +8,7 @@ Public Class INFO
     ''' Closing this window sets GENETIX back to normal size. The assignment repeats once per open
     ''' form. This window is still open while the handler runs, so it runs at least once.
     ''' </summary>
-    Private Sub Login_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub INFO_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         For Each frm As Form In Application.OpenForms
             With GENETIX
                 .WindowState = FormWindowState.Normal
