@@ -13,9 +13,9 @@ Public Class SecureHash
         Next
     End Sub
 
-    Public Function a4x() As String ' Function for build a random Salt, dont change
+    Public Function GenerateSalt() As String ' Function for build a random Salt, dont change
         Dim alphabet As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyzäüö0123456789!@#$%^&*()_+=][}{<>"
-        Dim encash As String = ""
+        Dim salt As String = ""
         Dim rng As New RNGCryptoServiceProvider()
         Dim sB As New StringBuilder
         ' Bounds 0 to 3 make four bytes, exactly what ToUInt32 reads.
@@ -29,14 +29,14 @@ Public Class SecureHash
             ' e.g. 100 Mod 84 gives index 16, the letter "Q".
             index = CInt(BitConverter.ToUInt32(buffer, 0) Mod CUInt(alphabet.Length))
             If String.IsNullOrEmpty(alphabet) Then alphabet = SaltxT.Text
-            encash += alphabet.Substring(index, 1)
+            salt += alphabet.Substring(index, 1)
         Next
         rng.Dispose()
-        Return encash
+        Return salt
     End Function
 
-    Public Function lol(ByVal password As String) As String
-        Dim textl As String
+    Public Function HashWithSalt(ByVal password As String) As String
+        Dim hash As String
         ' With no salt, a warning is shown and Nothing is returned instead of a hash.
         If SaltxT.Text = "" Then
 
@@ -45,11 +45,11 @@ Public Class SecureHash
         ElseIf Not SaltxT.Text = "" Then
             ' The salt goes after the password, and UTF-8 encodes ä, ü and ö as two bytes each.
             Dim code = System.Text.Encoding.UTF8.GetBytes(password & SaltxT.Text)
-            Dim HP As New System.Security.Cryptography.SHA512Cng()
+            Dim sha512 As New System.Security.Cryptography.SHA512Cng()
             ' The 64-byte SHA-512 digest becomes 88 Base64 characters.
-            textl = Convert.ToBase64String(HP.ComputeHash(code))
+            hash = Convert.ToBase64String(sha512.ComputeHash(code))
         End If
-        Return textl
+        Return hash
     End Function
 
     Private Sub SaltxT_TextChanged(sender As Object, e As EventArgs) Handles SaltxT.TextChanged
@@ -69,7 +69,7 @@ Public Class SecureHash
             Exit Sub
         End If
         If check = True Then
-            Securex.Text = lol(Basicx.Text)
+            Securex.Text = HashWithSalt(Basicx.Text)
         End If
 
     End Sub
@@ -104,6 +104,6 @@ Public Class SecureHash
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         ' Generate secure Salt.
-        SaltxT.Text = a4x()
+        SaltxT.Text = GenerateSalt()
     End Sub
 End Class
