@@ -62,15 +62,12 @@ Public Class SecureHash
 
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
-        Dim check As Boolean = True
         ' Empty input stops here, so the salt is never hashed on its own.
         If Basicx.Text = "" Then
             MessageBox.Show("Enter a Word, Sentence, String or Numbers to continue the hashing Process", "No valid String or Number", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        If check = True Then
-            Securex.Text = HashWithSalt(Basicx.Text)
-        End If
+        Securex.Text = HashWithSalt(Basicx.Text)
 
     End Sub
 

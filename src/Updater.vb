@@ -43,7 +43,7 @@ Public Class Updater
                 If _CurrentVersion > _InstalledVersion Then
                     Try
                         Dim ziel = Application.StartupPath & "\" & BuildFileOnlyName & "-" & CurrentFileVersion & BuildFileExtention
-                        If MsgBox("Do you want to download the latest update?" & vbCrLf & "Version " & CurrentFileVersion & vbCrLf & "Changelog: " & vbCrLf & BuildVersion(rawOutput, 1), 36, "Download Update") = MsgBoxResult.Yes Then
+                        If MsgBox("Do you want to download the latest update?" & vbCrLf & "Version " & CurrentFileVersion & vbCrLf & "Changelog: " & vbCrLf & BuildVersion(rawOutput, 1), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Download Update") = MsgBoxResult.Yes Then
                             DownloadBuild(ziel)
                             MsgBox("Update was downloaded, it will restart now!")
                             Process.Start(ziel)
